@@ -186,6 +186,23 @@ Partial Friend Class frmNsMain
         cmbSLTN.Items.Add("8")
         cmbSLTN.SelectedIndex = 0
 
+#If REDIAL Then
+        For i As Short = 0 To 9
+            cmbReLpN.Items.Add(CStr(i))
+        Next
+        cmbReLpN.SelectedIndex = 1
+
+        cmbReFlsh.Items.Add("0")
+        cmbReFlsh.Items.Add("1")
+        cmbReFlsh.SelectedIndex = 1
+
+        ' The reply formats that nsGetReDpInfo reads.
+        cmbReAns.Items.Add("0")
+        cmbReAns.Items.Add("1")
+        cmbReAns.Items.Add("F")
+        cmbReAns.SelectedIndex = 1
+#End If
+
         Dim Temp As String
         Temp = "Sample:  COUNTER(TR5822)  adr-02  'F1,G1,DL0,S0,S2'" & Chr(13)
         Temp = Temp & VB.Space(13) & "DMM(R6441A)      adr-03  'F1,R5,PR1,M0,H0,S1'" & Chr(13)
@@ -215,6 +232,9 @@ Partial Friend Class frmNsMain
         cmdBitOnOff.Enabled = False
         cmdDpChk2.Enabled = False
         cmdDPgen.Enabled = False
+#If REDIAL Then
+        cmdRDpChk.Enabled = False
+#End If
     End Sub
 
     ''' <summary>
@@ -231,6 +251,9 @@ Partial Friend Class frmNsMain
         cmdBitOnOff.Enabled = True
         cmdDpChk2.Enabled = True
         cmdDPgen.Enabled = True
+#If REDIAL Then
+        cmdRDpChk.Enabled = True
+#End If
     End Sub
 
     Private Sub optPort_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optPort.CheckedChanged

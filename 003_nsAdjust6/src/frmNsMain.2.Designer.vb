@@ -228,6 +228,7 @@ Partial Class frmNsMain
 		Me.MSComm1.OcxState = CType(resources.GetObject("MSComm1.OcxState"), System.Windows.Forms.AxHost.State)
 		Me.MSComm1.Size = New System.Drawing.Size(30, 30)
 		Me.MSComm1.TabIndex = 239
+		#If REDIAL Then
 		Me.Label49.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me.Label49.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Label49.ForeColor = System.Drawing.SystemColors.ControlText
@@ -391,6 +392,7 @@ Partial Class frmNsMain
 		Me.Label25.Size = New System.Drawing.Size(129, 17)
 		Me.Label25.TabIndex = 216
 		Me.Label25.Text = "Redial DP Check"
+		#End If
 		Me.Label40.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me.Label40.Cursor = System.Windows.Forms.Cursors.Default
 		Me.Label40.ForeColor = System.Drawing.SystemColors.ControlText

@@ -346,6 +346,7 @@ Partial Class frmNsMain
         Me.Controls.Add(_lblOrder_2)
         Me.Controls.Add(_lblOrder_1)
         Me.Controls.Add(_lblOrder_0)
+        #If REDIAL Then
         Me.Controls.Add(lblKeta)
         Me.Controls.Add(cmbReFlsh)
         Me.Controls.Add(cmbReLpN)
@@ -353,10 +354,13 @@ Partial Class frmNsMain
         Me.Controls.Add(txtEndPause)
         Me.Controls.Add(cmbReAns)
         Me.Controls.Add(lblRateR)
+        #End If
         Me.Controls.Add(lblStat2)
         Me.Controls.Add(lblMiniPos)
         Me.Controls.Add(lblRate2)
+        #If REDIAL Then
         Me.Controls.Add(cmdRDpChk)
+        #End If
         Me.Controls.Add(cmbPPS)
         Me.Controls.Add(cmdDPgen)
         Me.Controls.Add(cmbSLTN)
@@ -430,6 +434,7 @@ Partial Class frmNsMain
         Me.Controls.Add(cmdClose)
         Me.Controls.Add(cmdOpen)
         Me.Controls.Add(MSComm1)
+        #If REDIAL Then
         Me.Controls.Add(Label49)
         Me.Controls.Add(Label45)
         Me.Controls.Add(lblDpNumR)
@@ -446,6 +451,7 @@ Partial Class frmNsMain
         Me.Controls.Add(Label42)
         Me.Controls.Add(Label26)
         Me.Controls.Add(Label25)
+        #End If
         Me.Controls.Add(Label40)
         Me.Controls.Add(Label41)
         Me.Controls.Add(_Line2_9)

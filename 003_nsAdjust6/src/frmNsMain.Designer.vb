@@ -4,12 +4,14 @@ Partial Friend Class frmNsMain
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
 		Me.components = New System.ComponentModel.Container
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
+		#If REDIAL Then
 		Me.cmbReAns = New System.Windows.Forms.ComboBox
 		Me.cmbReFlsh = New System.Windows.Forms.ComboBox
 		Me.cmdRDpChk = New System.Windows.Forms.Button
 		Me.txtEndPause = New System.Windows.Forms.TextBox
 		Me.cmbReLpN = New System.Windows.Forms.ComboBox
 		Me.txtReDptime = New System.Windows.Forms.TextBox
+		#End If
 		Me.cmbPPS = New System.Windows.Forms.ComboBox
 		Me.cmdDPgen = New System.Windows.Forms.Button
 		Me.cmbSLTN = New System.Windows.Forms.ComboBox
@@ -84,6 +86,7 @@ Partial Friend Class frmNsMain
 		Me.cmdOpen = New System.Windows.Forms.Button
 		Me.TimIOM = New System.Windows.Forms.Timer(components)
 		Me.MSComm1 = New AxMSCommLib.AxMSComm
+		#If REDIAL Then
 		Me.Label49 = New System.Windows.Forms.Label
 		Me.Label45 = New System.Windows.Forms.Label
 		Me.lblDpNumR = New System.Windows.Forms.Label
@@ -102,6 +105,7 @@ Partial Friend Class frmNsMain
 		Me.Label42 = New System.Windows.Forms.Label
 		Me.Label26 = New System.Windows.Forms.Label
 		Me.Label25 = New System.Windows.Forms.Label
+		#End If
 		Me.Label40 = New System.Windows.Forms.Label
 		Me.Label41 = New System.Windows.Forms.Label
 		Me._Line2_9 = New System.Windows.Forms.Label
@@ -289,6 +293,7 @@ Partial Friend Class frmNsMain
 		CType(Me.optPort, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.txtLev, System.ComponentModel.ISupportInitialize).BeginInit()
 		Me.SuspendLayout()
+		#If REDIAL Then
 		'
 		'cmbReAns
 		'
@@ -366,6 +371,7 @@ Partial Friend Class frmNsMain
 		Me.txtReDptime.Size = New System.Drawing.Size(33, 19)
 		Me.txtReDptime.TabIndex = 217
 		Me.txtReDptime.Text = "1500"
+		#End If
 		'
 		'cmbPPS
 		'
