@@ -13,7 +13,7 @@ Module nsDecIomRsc
     Public flg As Short
 
     Public Declare Function GetTickCount Lib "kernel32" () As Integer
-    Public Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByRef lpszSoundName As String, ByVal uFlags As Integer) As Integer
+    Public Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
     Public Declare Function GetKeyState Lib "user32" (ByVal nVirtKey As Integer) As Short
     Public Declare Function GetKeyboardType Lib "user32" (ByVal nTypeFlag As Integer) As Integer
     Public Declare Function ExitWindowsEx Lib "user32" (ByVal uFlags As Integer, ByVal dwReserved As Integer) As Integer
@@ -396,11 +396,12 @@ Module nsDecIomRsc
         Dim t0 As Short
         Dim tch As String
 
+        ' Messages are pumped first: an I/O poll that runs then uses nsRcv and timer slot 99 too.
+        System.Windows.Forms.Application.DoEvents()
         nsRcv = ""
         rc = -1
         If Not frmNsMain.MSComm1.PortOpen Then nsGetRep = rc : Exit Function
         t0 = 99 : Call TimZset(t0)
-        System.Windows.Forms.Application.DoEvents()
         Do
             s = frmNsMain.MSComm1.Input
             Select Case s

@@ -454,6 +454,8 @@ Module nsDecIomRsc
         Dim ret As Short
         '...2秒間待っても応答がなかったら-1を返す
         ret = -1
+        ' Messages are pumped first: an I/O poll that runs then uses nsRcv and timer slot 99 too.
+        System.Windows.Forms.Application.DoEvents()
         '...グローバルバッファクリア
         nsRcv = ""
         '........ ポートオープンの有無を調べる
@@ -461,7 +463,6 @@ Module nsDecIomRsc
             Return ret
         Else
             nsAdjMain.TimZset(99)
-            System.Windows.Forms.Application.DoEvents()
             Do
                 buf = frmNsMain.MSComm1.Input
                 Select Case buf
