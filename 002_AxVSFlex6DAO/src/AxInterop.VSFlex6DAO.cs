@@ -659,4 +659,152 @@ namespace AxVSFlex6DAO
     /// the value through its event arguments.
     /// </summary>
     public delegate void _IvsFlexGridEvents_ValidateEditEventHandler(object sender, AxVSFlex6DAO._IvsFlexGridEvents_ValidateEditEvent e);
+
+    /// <summary>
+    /// The event classes that the grid handlers take. Nothing here reads their arguments, so they
+    /// carry none.
+    /// </summary>
+    public class _IvsFlexGridEvents_AfterEditEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_AfterMoveColumnEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_AfterRowColChangeEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_AfterSortEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_AfterUserResizeEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeDataRefreshEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeEditEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeMouseDownEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeMoveColumnEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforePageBreakEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeRowColChangeEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeScrollTipEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeSortEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_BeforeUserResizeEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_CellButtonClickEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_CompareEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_DrawCellEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_ErrorEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_GetHeaderRowEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_KeyDownEditEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_KeyDownEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_KeyPressEditEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_KeyPressEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_KeyUpEditEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_KeyUpEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_MouseDownEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_MouseMoveEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_MouseUpEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_OLECompleteDragEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_OLEDragDropEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_OLEDragOverEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_OLEGiveFeedbackEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_OLESetDataEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_OLEStartDragEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_StartEditEvent
+    {
+    }
+
+    public class _IvsFlexGridEvents_ValidateEditEvent
+    {
+    }
 }
