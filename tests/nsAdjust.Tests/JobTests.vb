@@ -35,6 +35,9 @@ Public Class JobTests
         Assert.True(WaitFor(Function() Bit(Form.lblOut(1), 5) = " 1" AndAlso Bit(Form.lblInp(1), 5) = " 1"))
         Run(Sub() Form.optPort(2).Checked = True)
         Assert.True(WaitFor(Function() Bit(Form.lblOut(1), 5) = " 0"))
+        ' Board 02 has 2 output and 1 input rows (PTNUM).
+        Assert.Equal({True, True, False, True, False}, Run(Function() {Form.lblOut(0).Enabled, Form.lblOut(1).Enabled,
+            Form.lblOut(2).Enabled, Form.lblInp(0).Enabled, Form.lblInp(1).Enabled}))
         Run(Sub() Form.optPort(1).Checked = True)
         Click(Form.cmdClose)
         Assert.True(WaitFor(Function() Form.lblConf.Text.EndsWith("Comm Off")))
