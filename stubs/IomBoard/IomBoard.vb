@@ -116,7 +116,8 @@ Public Class Board
         SyncLock state
             Try
                 Return AnswerLocked(command)
-            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is ArgumentException
+            Catch ex As Exception
+                ' A command whose fields do not read (bad hex, too short, speed 0) is not understood.
                 Return New Reply("?")
             End Try
         End SyncLock
