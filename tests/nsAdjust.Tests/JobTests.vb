@@ -26,7 +26,6 @@ Public Class JobTests
     <Fact>
     Public Sub Open_handshakes_and_polls_the_chosen_board_and_Close_closes()
         Click(Form.cmdClose)
-        Board.Answer("EN0115")
         Click(Form.cmdOpen)
         Assert.True(WaitFor(Function() Form.lblConf.Text.EndsWith("Comm  On")))
         Assert.True(Run(Function() Form.cmdClose.Enabled AndAlso Form.cmdGpInit.Enabled AndAlso Not Form.cmdOpen.Enabled))
