@@ -6,10 +6,10 @@ cd "$(dirname "$0")"
 dotnet build nsAdjust.slnx -nologo -v:q
 export MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+if [ -n "$DISPLAY" ]; then run=(); else run=(xvfb-run -a); fi
 passed=0 failed=0
 for tests in tests/bin/*.Tests/*.Tests.dll; do
   # Each test assembly in a process of its own: the programs' tests share one window.
-  if [ -n "$DISPLAY" ]; then run=(); else run=(xvfb-run -a); fi
   "${run[@]}" mono "$runner" "$tests" -noappdomain | tee /tmp/xunit.$$.log || true
   total=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2 \3/p' /tmp/xunit.$$.log)
   [ -n "$total" ] || total="0 1 0"
