@@ -3,14 +3,15 @@
 # Mono, inside Xvfb when there is no display. Usage: ./build.sh
 set -e
 cd "$(dirname "$0")"
+# One X server for the whole run.
+if [ -z "$DISPLAY" ]; then exec xvfb-run -a "$0" "$@"; fi
 dotnet build nsAdjust.slnx -nologo -v:q
 export MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-if [ -n "$DISPLAY" ]; then run=(); else run=(xvfb-run -a); fi
 passed=0 failed=0
 for tests in tests/bin/*.Tests/*.Tests.dll; do
   # Each test assembly in a process of its own: the programs' tests share one window.
-  "${run[@]}" mono "$runner" "$tests" -noappdomain | tee /tmp/xunit.$$.log || true
+  mono "$runner" "$tests" -noappdomain | tee /tmp/xunit.$$.log || true
   total=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2 \3/p' /tmp/xunit.$$.log)
   [ -n "$total" ] || total="0 1 0"
   set -- $total
