@@ -253,10 +253,10 @@ Module nsDecIomRsc
         flg = nsSndGetRep(str1, 0)
     End Sub
     Sub nsSndCommand(ByVal cm As String)
-        ' The buffer is cleared even when the port is closed. No reply is read here, and callers
-        ' collect it with nsGetRep.
-        frmNsMain.MSComm1.InBufferCount = 0
+        ' Nothing is done when the port is closed. No reply is read here, and callers collect it
+        ' with nsGetRep.
         If Not frmNsMain.MSComm1.PortOpen Then Exit Sub
+        frmNsMain.MSComm1.InBufferCount = 0
         frmNsMain.MSComm1.Output = cm & Chr(&HD)
     End Sub
     Function nsGetDpItems(ByRef dpnum As System.Int16, ByRef dprt As System.Single, ByRef pps As System.Single) As System.Int16

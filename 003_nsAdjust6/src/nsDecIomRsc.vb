@@ -274,12 +274,12 @@ Module nsDecIomRsc
     End Sub
 
     Public Sub nsSndCommand(ByVal cm As String)
-        ' The input buffer is cleared first so a later nsGetRep reads only this command's reply.
-        ' If the port is closed the command is silently dropped.
-        frmNsMain.MSComm1.InBufferCount = 0
+        ' If the port is closed the command is silently dropped. Otherwise the input buffer is
+        ' cleared first so a later nsGetRep reads only this command's reply.
         If Not frmNsMain.MSComm1.PortOpen Then
             Exit Sub
         End If
+        frmNsMain.MSComm1.InBufferCount = 0
         frmNsMain.MSComm1.Output = cm & Chr(13)
     End Sub
 

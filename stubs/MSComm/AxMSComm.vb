@@ -66,10 +66,9 @@ Namespace AxMSCommLib
             End Get
         End Property
 
-        ''' <summary>Setting it (to 0) discards what was received and not read.</summary>
+        ''' <summary>Setting it (to 0) discards what was received and not read; the port must be open.</summary>
         Public WriteOnly Property InBufferCount As Short
             Set(ByVal value As Short)
-                If line Is Nothing Then Return
                 Receive(0)
                 received.Length = 0
             End Set
