@@ -65,7 +65,7 @@ Partial Friend Class frmNsMain
         ' Commas are removed so that only the digits go into the count and the command.
         Do While pos1
             str1 = VB.Left(str1, pos1 - 1) & Mid(str1, pos1 + 1)
-            pos1 = InStr(pos1 + 1, str1, ",")
+            pos1 = InStr(pos1, str1, ",")
         Loop
 
         pos1 = InStr(1, str1, "0")
