@@ -3,8 +3,8 @@
 # Mono, inside Xvfb when there is no display. Usage: ./build.sh
 set -e
 cd "$(dirname "$0")"
-# One X server for the whole run.
-if [ -z "$DISPLAY" ]; then exec xvfb-run -a "$0" "$@"; fi
+# One X server for the whole run, kept from resetting when one test process ends and the next connects.
+if [ -z "$DISPLAY" ]; then exec xvfb-run -a -s -noreset "$0" "$@"; fi
 dotnet build nsAdjust.slnx -nologo -v:q
 export MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
