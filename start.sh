@@ -5,8 +5,8 @@
 set -e
 cd "$(dirname "$0")"
 case "$1" in
-  nsAdjust5) dir=001_nsAdjust5 ;;
-  nsAdjust6) dir=003_nsAdjust6 ;;
+  nsAdjust5) dir=nsAdjust5 ;;
+  nsAdjust6) dir=nsAdjust6 ;;
   *) echo "usage: $0 nsAdjust5|nsAdjust6" >&2; exit 2 ;;
 esac
 port=${IOM_PORT:-5003}
