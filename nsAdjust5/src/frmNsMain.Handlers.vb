@@ -278,7 +278,7 @@ Partial Friend Class frmNsMain
                     lblInp(i).Enabled = False
                 Next
             End If
-            Call PlaySound(5)
+            Call PlaySound(ClickSnd)
         End If
     End Sub
 
@@ -399,7 +399,7 @@ Partial Friend Class frmNsMain
             Else
                 Call nsBitOff(PTiom Or Index, ix \ 2)
             End If
-            Call PlaySound(5)
+            Call PlaySound(ClickSnd)
         End If
     End Sub
     Private Sub cmdOutClr_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOutClr.Click
