@@ -12,7 +12,6 @@ Partial Friend Class frmNsMain
         Dim i2 As Short
         Dim sng0 As Single
         Dim str1 As String
-        Dim dp_rat As Single
         Dim pitch As Single
         Dim mini As Single
         Dim chk_rts As Short
@@ -51,7 +50,6 @@ Partial Friend Class frmNsMain
         Dim dp_pos As String
         Dim str1 As String
         Dim pos1 As Short
-        Dim pos2 As Short
         Dim pos3 As Short
         Dim pps As Short
         Dim sltn As Short

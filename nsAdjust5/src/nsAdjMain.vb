@@ -120,7 +120,6 @@ ErrHandr:
     Public Sub PlaySound(ByRef n As System.Int16)
         Dim flg As Short
         Dim fnam As String
-        Dim dmy As Object
 
         fnam = ""
         Select Case n

@@ -262,7 +262,6 @@ Module nsDecIomRsc
     Function nsGetDpItems(ByRef dpnum As System.Int16, ByRef dprt As System.Single, ByRef pps As System.Single) As System.Int16
         '1つの子機のＣＴＺ穴のDPレートとパルス数ｐｐｓを指定された子機の計測タイミングで計測する
         '        nsGetDpItems = ステータス(dpnum:子機番号(ctz:0-15),ctz:計測タイミング(0-3))
-        Dim i0 As Short
         Dim f1 As Single
         Dim f2 As Single
         Dim rst As Short
@@ -302,7 +301,6 @@ Module nsDecIomRsc
     Function nsGetTowDpInfo(ByRef dpn1 As System.Int16, ByRef dpn2 As System.Int16, ByRef dprt As System.Single, ByRef pps As System.Single, ByRef mps As System.Single) As System.Int16
         '2つの子機間の平均ピッチと平均レートとミニマッププリント位置を返す
         '        nsGetTowDpInfo = ステータス(dpn1-2(ctz:0-15),dprt:DPレート,pps:ピッチ,mps:ミニマッププリント位置)
-        Dim i0 As Short
         Dim f1 As Single
         Dim f2 As Single
         Dim rst As Short
@@ -344,7 +342,6 @@ Module nsDecIomRsc
         Dim rc As System.Int16
         Dim i0 As Short
         Dim t0 As Short
-        Dim tch As String
 
         ' A non-zero tout is appended as two hex digits. For example, 5 gives "05".
         If tout Then cm = cm & Right("0" & Hex(tout), 2)
@@ -394,7 +391,6 @@ Module nsDecIomRsc
         Dim s As String
         Dim rc As System.Int16
         Dim t0 As Short
-        Dim tch As String
 
         ' Messages are pumped first: an I/O poll that runs then uses nsRcv and timer slot 99 too.
         System.Windows.Forms.Application.DoEvents()
@@ -421,7 +417,6 @@ Module nsDecIomRsc
     ''' arrived.
     ''' </summary>
     Sub nsMyConSciInit()
-        Dim i As Short
         Dim i0 As Integer
         Call System.Windows.Forms.Application.DoEvents()
         With frmNsMain

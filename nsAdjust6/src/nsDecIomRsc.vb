@@ -481,7 +481,6 @@ Module nsDecIomRsc
     End Function
 
     Public Sub nsMyConSciInit()
-        Dim i As Short = 0
         Dim tm As Int32
         System.Windows.Forms.Application.DoEvents()
         ' After "Z" the loop busy-waits 100 ticks, then the input buffer is discarded so any late
