@@ -138,12 +138,10 @@ ErrHandr:
             Case ClickSnd2
                 fnam = "ClickSnd2"
         End Select
-        With frmNsMain
-            If n < 6 Then
-                ' Flag 1 is SND_ASYNC, so playback does not block the caller.
-                flg = sndPlaySound(DirData & fnam & ".wav", 1)
-            End If
-        End With
+        If n < 6 Then
+            ' Flag 1 is SND_ASYNC, so playback does not block the caller.
+            flg = sndPlaySound(DirData & fnam & ".wav", 1)
+        End If
     End Sub
     ''' <summary>
     ''' Timer slots run from 0 to 100. Higher slots are ignored, and GetTim returns 0 for them.

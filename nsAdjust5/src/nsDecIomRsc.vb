@@ -52,42 +52,30 @@ Module nsDecIomRsc
     Sub nsBitOn(ByRef PT As System.Int16, ByRef BT As System.Int16)
         'ポート PT のビット BT をオン
         frmNsMain.MSComm1.Output = "EN" & Right("00" & Hex(PT), 3) & Right(Hex(BT), 1) & Chr(&HD)
-        With frmNsMain
-            nsOutTbl(nsGetOutTblNo(PT)) = nsOutTbl(nsGetOutTblNo(PT)) Or (2 ^ BT)
-        End With
+        nsOutTbl(nsGetOutTblNo(PT)) = nsOutTbl(nsGetOutTblNo(PT)) Or (2 ^ BT)
     End Sub
     Sub nsBitOff(ByRef PT As System.Int16, ByRef BT As System.Int16)
         'ポート PT のビット BT をオフ
         frmNsMain.MSComm1.Output = "EF" & Right("00" & Hex(PT), 3) & Right(Hex(BT), 1) & Chr(&HD)
-        With frmNsMain
-            nsOutTbl(nsGetOutTblNo(PT)) = nsOutTbl(nsGetOutTblNo(PT)) And (Not 2 ^ BT)
-        End With
+        nsOutTbl(nsGetOutTblNo(PT)) = nsOutTbl(nsGetOutTblNo(PT)) And (Not 2 ^ BT)
     End Sub
     Function nsPortQinp(ByRef PT As System.Int16) As Short
         'ポートの状態を調べる ＝ ポート PT の状態を返す
         Dim rst As Short
-        Dim str1 As String
-        Dim str2 As Short
 
         ' If there is no reply, nsRcv is empty and Val("&H") gives 0, so a failure reads the same
         ' as port value 0.
         rst = nsSndGetRep("EO" & Right("00" & Hex(PT), 3), 0)
 
-        str1 = nsRcv
-        str2 = Val("&H" & Mid(str1, 4, 2))
-        nsPortQinp = str2
+        nsPortQinp = Val("&H" & Mid(nsRcv, 4, 2))
     End Function
     Function nsPortIinp(ByRef PT As System.Int16) As Short
         'ポートの状態を調べる ＝ ポート PT の状態を返す
         Dim rst As Short
-        Dim str1 As String
-        Dim str2 As Short
 
         rst = nsSndGetRep("EI" & Right("00" & Hex(PT), 3), 0)
 
-        str1 = nsRcv
-        str2 = Val("&H" & Mid(str1, 4, 2))
-        nsPortIinp = str2
+        nsPortIinp = Val("&H" & Mid(nsRcv, 4, 2))
     End Function
     Sub nsPortInit(ByRef Dmy As System.Int16)
         'ポート 全てを非出力状態にする(配列を０にする)
@@ -120,24 +108,20 @@ Module nsDecIomRsc
         '続く16ポートデータを取得する(bdn（0,8,16,24...240,248）下位3bit無視）16ビット
         Dim flg As Short
         Dim j As Short, k As Short
-        Dim str1 As String
         Dim h As Short
-        Dim b As Short
 
         ' The mask rounds bdn down to a multiple of 16 within 0 to 496 and writes that back to the
         ' caller. For example, 37 becomes 32.
         bdn = bdn And &H1F0
         flg = nsSndGetRep("EB" & Right("00" & Hex(bdn), 3), 0)
 
-        str1 = nsRcv
-        h = Val("&H" & Mid(str1, 3, 2))
+        h = Val("&H" & Mid(nsRcv, 3, 2))
         j = 0
 
         For k = 0 To 15
             ' Sixteen two-digit hex values start at character 7, so dary needs at least 16
             ' elements.
-            b = Val("&H" & Mid(str1, 7 + j, 2))
-            dary(k) = b
+            dary(k) = Val("&H" & Mid(nsRcv, 7 + j, 2))
             j = j + 2
         Next
     End Sub

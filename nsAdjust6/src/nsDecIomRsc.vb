@@ -1,6 +1,6 @@
 Module nsDecIomRsc
 
-#Region " Variable & Consttant Define "
+#Region " Variable & Constant Define "
     Public nsRcv As String
     '=============================================================
     '         Ａ／Ｄ変換標準値テーブル用定数
@@ -170,7 +170,7 @@ Module nsDecIomRsc
         Dim tmp As String
         Dim tmpLen, chk As Short
         Dim value As Double
-        Dim c1, c2 As Boolean
+        Dim c1 As Boolean
         ' Makes at most two read attempts. A reply of four characters or fewer counts as failed,
         ' and after two failures -9.999E-99 is returned as the marker value.
         Do
@@ -179,8 +179,7 @@ Module nsDecIomRsc
             c1 = nsGetRep(1500) <> 0            '冗長部を追加する
 
             ' Strips the echoed "GR:" prefix so that Val sees the number first.
-            c2 = InStr(nsRcv, "GR:") <> 0
-            If c2 Then
+            If InStr(nsRcv, "GR:") <> 0 Then
                 tmp = Mid$(nsRcv, 4)
             Else
                 tmp = nsRcv
@@ -188,8 +187,7 @@ Module nsDecIomRsc
             tmpLen = Len(tmp)
             If (tmpLen > 4) Then
                 ' A doubled sign would stop Val, so one sign character is dropped.
-                c2 = (Left$(tmp, 2) = "++") Or (Left$(tmp, 2) = "--")
-                If c2 Then
+                If (Left$(tmp, 2) = "++") Or (Left$(tmp, 2) = "--") Then
                     tmp = Mid$(tmp, 2)
                 End If
                 value = Val(tmp)
@@ -199,15 +197,12 @@ Module nsDecIomRsc
                 c1 = False
             End If
             System.Windows.Forms.Application.DoEvents()
-            c2 = c1     'cf. chkproc 冗長部を追加する
-            If c2 Then
+            If c1 Then
                 Exit Do
             End If
             chk = chk + 1
-            c2 = chk < 2
-        Loop While c2
-        c2 = c1 = False
-        If c2 Then
+        Loop While chk < 2
+        If Not c1 Then
             '...フラグのチェック
             value = -9.999E-99
         End If
@@ -432,7 +427,7 @@ Module nsDecIomRsc
                         '.........null data の時 追加
                     Case Is < " "
                     Case Else
-                        nsRcv = nsRcv & buf + ""
+                        nsRcv = nsRcv & buf
                 End Select
             Loop Until nsAdjMain.GetTim(99) >= 1500
             ' A reply echoing a different first letter belongs to another exchange, so the link is
@@ -472,7 +467,7 @@ Module nsDecIomRsc
 
                     Case Is < " "
                     Case Else
-                        nsRcv = nsRcv & buf + ""
+                        nsRcv = nsRcv & buf
                 End Select
             Loop Until nsAdjMain.GetTim(99) >= wt_tim
             Return ret
