@@ -832,7 +832,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_31
 		'
-		Me._optPort_31.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_31.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_31.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_31.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_31, CType(31, Short))
@@ -847,7 +847,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_30
 		'
-		Me._optPort_30.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_30.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_30.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_30.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_30, CType(30, Short))
@@ -862,7 +862,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_29
 		'
-		Me._optPort_29.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_29.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_29.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_29.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_29, CType(29, Short))
@@ -877,7 +877,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_28
 		'
-		Me._optPort_28.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_28.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_28.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_28.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_28, CType(28, Short))
@@ -892,7 +892,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_27
 		'
-		Me._optPort_27.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_27.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_27.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_27.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_27, CType(27, Short))
@@ -907,7 +907,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_26
 		'
-		Me._optPort_26.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_26.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_26.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_26.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_26, CType(26, Short))
@@ -922,7 +922,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_25
 		'
-		Me._optPort_25.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_25.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_25.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_25.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_25, CType(25, Short))
@@ -937,7 +937,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_24
 		'
-		Me._optPort_24.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_24.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_24.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_24.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_24, CType(24, Short))
@@ -952,7 +952,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_23
 		'
-		Me._optPort_23.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_23.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_23.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_23.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_23, CType(23, Short))
@@ -967,7 +967,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_22
 		'
-		Me._optPort_22.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_22.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_22.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_22.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_22, CType(22, Short))
@@ -982,7 +982,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_21
 		'
-		Me._optPort_21.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_21.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_21.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_21.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_21, CType(21, Short))
@@ -997,7 +997,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_20
 		'
-		Me._optPort_20.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_20.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_20.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_20.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_20, CType(20, Short))
@@ -1012,7 +1012,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_19
 		'
-		Me._optPort_19.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_19.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_19.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_19.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_19, CType(19, Short))
@@ -1027,7 +1027,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_18
 		'
-		Me._optPort_18.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_18.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_18.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_18.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_18, CType(18, Short))
@@ -1042,7 +1042,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_17
 		'
-		Me._optPort_17.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_17.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_17.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_17.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_17, CType(17, Short))
@@ -1057,7 +1057,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_16
 		'
-		Me._optPort_16.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_16.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_16.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_16.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_16, CType(16, Short))
@@ -1072,7 +1072,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_15
 		'
-		Me._optPort_15.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_15.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_15.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_15.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_15, CType(15, Short))
@@ -1087,7 +1087,7 @@ Partial Friend Class frmNsMain
 		'
 		'_optPort_14
 		'
-		Me._optPort_14.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+		Me._optPort_14.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
 		Me._optPort_14.Cursor = System.Windows.Forms.Cursors.Default
 		Me._optPort_14.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.optPort.SetIndex(Me._optPort_14, CType(14, Short))

@@ -10,7 +10,7 @@ Partial Class frmNsMain
         Me._lblPt_2.Size = New System.Drawing.Size(17, 17)
         Me._lblPt_2.TabIndex = 66
         Me._lblPt_2.Text = "02"
-        Me._lblPt_1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._lblPt_1.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._lblPt_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblPt_1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 7.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._lblPt_1.ForeColor = System.Drawing.SystemColors.ControlText
@@ -21,7 +21,7 @@ Partial Class frmNsMain
         Me._lblPt_1.Size = New System.Drawing.Size(17, 17)
         Me._lblPt_1.TabIndex = 65
         Me._lblPt_1.Text = "01"
-        Me._lblPt_0.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._lblPt_0.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._lblPt_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblPt_0.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 7.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me._lblPt_0.ForeColor = System.Drawing.SystemColors.ControlText
@@ -32,7 +32,7 @@ Partial Class frmNsMain
         Me._lblPt_0.Size = New System.Drawing.Size(17, 17)
         Me._lblPt_0.TabIndex = 64
         Me._lblPt_0.Text = "00"
-        Me._LblOMsk_3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._LblOMsk_3.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._LblOMsk_3.Cursor = System.Windows.Forms.Cursors.Default
         Me._LblOMsk_3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._LblOMsk_3.ForeColor = System.Drawing.SystemColors.ControlText
@@ -43,7 +43,7 @@ Partial Class frmNsMain
         Me._LblOMsk_3.Size = New System.Drawing.Size(97, 17)
         Me._LblOMsk_3.TabIndex = 31
         Me._LblOMsk_3.Text = "    0 1 2 3 4 5 6 7"
-        Me._LblOMsk_2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._LblOMsk_2.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._LblOMsk_2.Cursor = System.Windows.Forms.Cursors.Default
         Me._LblOMsk_2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._LblOMsk_2.ForeColor = System.Drawing.SystemColors.ControlText
@@ -54,7 +54,7 @@ Partial Class frmNsMain
         Me._LblOMsk_2.Size = New System.Drawing.Size(97, 17)
         Me._LblOMsk_2.TabIndex = 30
         Me._LblOMsk_2.Text = "    0 1 2 3 4 5 6 7"
-        Me._LblOMsk_1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._LblOMsk_1.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._LblOMsk_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._LblOMsk_1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._LblOMsk_1.ForeColor = System.Drawing.SystemColors.ControlText
@@ -65,7 +65,7 @@ Partial Class frmNsMain
         Me._LblOMsk_1.Size = New System.Drawing.Size(97, 17)
         Me._LblOMsk_1.TabIndex = 29
         Me._LblOMsk_1.Text = "    0 1 2 3 4 5 6 7"
-        Me.lblConf.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.lblConf.BackColor = System.Drawing.Color.FromArgb(255, 128, 128)
         Me.lblConf.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblConf.Cursor = System.Windows.Forms.Cursors.Default
         Me.lblConf.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
@@ -77,7 +77,7 @@ Partial Class frmNsMain
         Me.lblConf.TabIndex = 28
         Me.lblConf.Text = "               Comm Off"
         Me.lblConf.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.Label3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label3.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me.Label3.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label3.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
@@ -87,7 +87,7 @@ Partial Class frmNsMain
         Me.Label3.Size = New System.Drawing.Size(41, 17)
         Me.Label3.TabIndex = 24
         Me.Label3.Text = "GPIB "
-        Me.Label1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label1.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me.Label1.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
@@ -97,7 +97,7 @@ Partial Class frmNsMain
         Me.Label1.Size = New System.Drawing.Size(121, 17)
         Me.Label1.TabIndex = 23
         Me.Label1.Text = "Audio Generator"
-        Me._lblInp_7.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_7.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_7.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_7.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_7.ForeColor = System.Drawing.Color.Cyan
@@ -108,7 +108,7 @@ Partial Class frmNsMain
         Me._lblInp_7.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_7.TabIndex = 21
         Me._lblInp_7.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_6.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_6.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_6.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_6.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_6.ForeColor = System.Drawing.Color.Cyan
@@ -119,7 +119,7 @@ Partial Class frmNsMain
         Me._lblInp_6.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_6.TabIndex = 20
         Me._lblInp_6.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_5.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_5.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_5.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_5.ForeColor = System.Drawing.Color.Cyan
@@ -130,7 +130,7 @@ Partial Class frmNsMain
         Me._lblInp_5.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_5.TabIndex = 19
         Me._lblInp_5.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_4.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_4.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_4.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_4.ForeColor = System.Drawing.Color.Cyan
@@ -141,7 +141,7 @@ Partial Class frmNsMain
         Me._lblInp_4.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_4.TabIndex = 18
         Me._lblInp_4.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_3.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_3.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_3.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_3.ForeColor = System.Drawing.Color.Cyan
@@ -152,7 +152,7 @@ Partial Class frmNsMain
         Me._lblInp_3.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_3.TabIndex = 17
         Me._lblInp_3.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_2.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_2.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_2.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_2.ForeColor = System.Drawing.Color.Cyan
@@ -163,7 +163,7 @@ Partial Class frmNsMain
         Me._lblInp_2.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_2.TabIndex = 16
         Me._lblInp_2.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_1.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_1.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_1.ForeColor = System.Drawing.Color.Cyan
@@ -174,7 +174,7 @@ Partial Class frmNsMain
         Me._lblInp_1.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_1.TabIndex = 15
         Me._lblInp_1.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblInp_0.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblInp_0.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblInp_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblInp_0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblInp_0.ForeColor = System.Drawing.Color.Cyan
@@ -185,7 +185,7 @@ Partial Class frmNsMain
         Me._lblInp_0.Size = New System.Drawing.Size(88, 17)
         Me._lblInp_0.TabIndex = 14
         Me._lblInp_0.Text = " 1 1 1 1 1 1 1 1"
-        Me._LblOMsk_0.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._LblOMsk_0.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._LblOMsk_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._LblOMsk_0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._LblOMsk_0.ForeColor = System.Drawing.SystemColors.ControlText
@@ -196,10 +196,10 @@ Partial Class frmNsMain
         Me._LblOMsk_0.Size = New System.Drawing.Size(97, 17)
         Me._LblOMsk_0.TabIndex = 4
         Me._LblOMsk_0.Text = "    0 1 2 3 4 5 6 7"
-        Me._lblOrder_3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._lblOrder_3.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._lblOrder_3.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOrder_3.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me._lblOrder_3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me._lblOrder_3.ForeColor = System.Drawing.Color.FromArgb(192, 0, 0)
         Me.lblOrder.SetIndex(Me._lblOrder_3, CType(3, Short))
         Me._lblOrder_3.Location = New System.Drawing.Point(24, 448)
         Me._lblOrder_3.Name = "_lblOrder_3"
@@ -207,10 +207,10 @@ Partial Class frmNsMain
         Me._lblOrder_3.Size = New System.Drawing.Size(11, 17)
         Me._lblOrder_3.TabIndex = 13
         Me._lblOrder_3.Text = "3"
-        Me._lblOrder_2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._lblOrder_2.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._lblOrder_2.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOrder_2.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me._lblOrder_2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me._lblOrder_2.ForeColor = System.Drawing.Color.FromArgb(192, 0, 0)
         Me.lblOrder.SetIndex(Me._lblOrder_2, CType(2, Short))
         Me._lblOrder_2.Location = New System.Drawing.Point(24, 432)
         Me._lblOrder_2.Name = "_lblOrder_2"
@@ -218,10 +218,10 @@ Partial Class frmNsMain
         Me._lblOrder_2.Size = New System.Drawing.Size(11, 17)
         Me._lblOrder_2.TabIndex = 12
         Me._lblOrder_2.Text = "2"
-        Me._lblOrder_1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._lblOrder_1.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._lblOrder_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOrder_1.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me._lblOrder_1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me._lblOrder_1.ForeColor = System.Drawing.Color.FromArgb(192, 0, 0)
         Me.lblOrder.SetIndex(Me._lblOrder_1, CType(1, Short))
         Me._lblOrder_1.Location = New System.Drawing.Point(24, 416)
         Me._lblOrder_1.Name = "_lblOrder_1"
@@ -229,7 +229,7 @@ Partial Class frmNsMain
         Me._lblOrder_1.Size = New System.Drawing.Size(11, 17)
         Me._lblOrder_1.TabIndex = 11
         Me._lblOrder_1.Text = "1"
-        Me._lblOut_7.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_7.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_7.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_7.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_7.ForeColor = System.Drawing.Color.Yellow
@@ -240,7 +240,7 @@ Partial Class frmNsMain
         Me._lblOut_7.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_7.TabIndex = 10
         Me._lblOut_7.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOut_6.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_6.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_6.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_6.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_6.ForeColor = System.Drawing.Color.Yellow
@@ -251,7 +251,7 @@ Partial Class frmNsMain
         Me._lblOut_6.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_6.TabIndex = 9
         Me._lblOut_6.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOut_5.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_5.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_5.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_5.ForeColor = System.Drawing.Color.Yellow
@@ -262,7 +262,7 @@ Partial Class frmNsMain
         Me._lblOut_5.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_5.TabIndex = 8
         Me._lblOut_5.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOut_4.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_4.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_4.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_4.ForeColor = System.Drawing.Color.Yellow
@@ -273,7 +273,7 @@ Partial Class frmNsMain
         Me._lblOut_4.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_4.TabIndex = 7
         Me._lblOut_4.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOut_3.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_3.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_3.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_3.ForeColor = System.Drawing.Color.Yellow
@@ -284,7 +284,7 @@ Partial Class frmNsMain
         Me._lblOut_3.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_3.TabIndex = 6
         Me._lblOut_3.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOut_2.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_2.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_2.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_2.ForeColor = System.Drawing.Color.Yellow
@@ -295,7 +295,7 @@ Partial Class frmNsMain
         Me._lblOut_2.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_2.TabIndex = 5
         Me._lblOut_2.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOut_1.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_1.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_1.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_1.ForeColor = System.Drawing.Color.Yellow
@@ -306,10 +306,10 @@ Partial Class frmNsMain
         Me._lblOut_1.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_1.TabIndex = 3
         Me._lblOut_1.Text = " 1 1 1 1 1 1 1 1"
-        Me._lblOrder_0.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me._lblOrder_0.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me._lblOrder_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOrder_0.Font = New System.Drawing.Font("ＭＳ Ｐゴシック", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me._lblOrder_0.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me._lblOrder_0.ForeColor = System.Drawing.Color.FromArgb(192, 0, 0)
         Me.lblOrder.SetIndex(Me._lblOrder_0, CType(0, Short))
         Me._lblOrder_0.Location = New System.Drawing.Point(23, 400)
         Me._lblOrder_0.Name = "_lblOrder_0"
@@ -317,7 +317,7 @@ Partial Class frmNsMain
         Me._lblOrder_0.Size = New System.Drawing.Size(11, 17)
         Me._lblOrder_0.TabIndex = 2
         Me._lblOrder_0.Text = "0"
-        Me._lblOut_0.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me._lblOut_0.BackColor = System.Drawing.Color.FromArgb(128, 128, 128)
         Me._lblOut_0.Cursor = System.Windows.Forms.Cursors.Default
         Me._lblOut_0.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblOut_0.ForeColor = System.Drawing.Color.Yellow
@@ -328,7 +328,7 @@ Partial Class frmNsMain
         Me._lblOut_0.Size = New System.Drawing.Size(88, 17)
         Me._lblOut_0.TabIndex = 1
         Me._lblOut_0.Text = " 1 1 1 1 1 1 1 1"
-        Me.Label33.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Label33.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me.Label33.Cursor = System.Windows.Forms.Cursors.Default
         Me.Label33.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label33.Location = New System.Drawing.Point(648, 162)
@@ -340,7 +340,7 @@ Partial Class frmNsMain
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
-        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.BackColor = System.Drawing.Color.FromArgb(255, 255, 192)
         Me.ClientSize = New System.Drawing.Size(771, 547)
         Me.Controls.Add(_lblOrder_3)
         Me.Controls.Add(_lblOrder_2)
