@@ -302,16 +302,13 @@ namespace AxVSFlex6DAO
             // single parameter.
             object[] paramsArray = new object[] {
                     System.Reflection.Missing.Value};
-            object[] temp0 = paramsArray;
-            System.Type temp1 = typeof(VSFlex6DAO.IvsFlexString);
             // GetMethod looks the method up by its exact name. If IvsFlexString ever declares a
             // second overload with this name, this lookup throws AmbiguousMatchException. If the
-            // method is renamed, temp2 becomes null and Invoke throws NullReferenceException.
-            System.Reflection.MethodInfo temp2 = temp1.GetMethod("get_MatchStart");
+            // method is renamed, GetMethod returns null and Invoke throws NullReferenceException.
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("get_MatchStart");
             // Invoke returns object, so the cast unboxes. If the COM call gives back null or a
             // non-int, this throws instead of returning a default.
-            int returnItem = ((int)(temp2.Invoke(ocx, temp0)));
-            return returnItem;
+            return ((int)(method.Invoke(ocx, paramsArray)));
         }
         
         /// <summary>
@@ -326,8 +323,7 @@ namespace AxVSFlex6DAO
             }
             // This calls the typed interface directly. Unlike the parameterless overload, no
             // reflection lookup is involved.
-            int returnValue = ocx.get_MatchStart(matchIndex);
-            return returnValue;
+            return ocx.get_MatchStart(matchIndex);
         }
         
         /// <summary>
@@ -342,11 +338,8 @@ namespace AxVSFlex6DAO
             }
             object[] paramsArray = new object[] {
                     System.Reflection.Missing.Value};
-            object[] temp3 = paramsArray;
-            System.Type temp4 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp5 = temp4.GetMethod("get_MatchLength");
-            int returnItem = ((int)(temp5.Invoke(ocx, temp3)));
-            return returnItem;
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("get_MatchLength");
+            return ((int)(method.Invoke(ocx, paramsArray)));
         }
         
         public virtual int get_MatchLength(object matchIndex)
@@ -355,8 +348,7 @@ namespace AxVSFlex6DAO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MatchLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = ocx.get_MatchLength(matchIndex);
-            return returnValue;
+            return ocx.get_MatchLength(matchIndex);
         }
         
         /// <summary>
@@ -371,13 +363,10 @@ namespace AxVSFlex6DAO
             }
             object[] paramsArray = new object[] {
                     System.Reflection.Missing.Value};
-            object[] temp6 = paramsArray;
-            System.Type temp7 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp8 = temp7.GetMethod("get_MatchString");
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("get_MatchString");
             // The cast to string accepts null, so a null returned by the control passes through
             // without an exception.
-            string returnItem = ((string)(temp8.Invoke(ocx, temp6)));
-            return returnItem;
+            return ((string)(method.Invoke(ocx, paramsArray)));
         }
         
         public virtual string get_MatchString(object matchIndex)
@@ -386,8 +375,7 @@ namespace AxVSFlex6DAO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_MatchString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = ocx.get_MatchString(matchIndex);
-            return returnValue;
+            return ocx.get_MatchString(matchIndex);
         }
         
         /// <summary>
@@ -406,10 +394,8 @@ namespace AxVSFlex6DAO
             object[] paramsArray = new object[] {
                     Type.Missing,
                     pVal};
-            object[] temp9 = paramsArray;
-            System.Type temp10 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp11 = temp10.GetMethod("set_MatchString");
-            temp11.Invoke(ocx, temp9);
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("set_MatchString");
+            method.Invoke(ocx, paramsArray);
         }
         
         /// <summary>
@@ -437,11 +423,8 @@ namespace AxVSFlex6DAO
             }
             object[] paramsArray = new object[] {
                     System.Reflection.Missing.Value};
-            object[] temp12 = paramsArray;
-            System.Type temp13 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp14 = temp13.GetMethod("get_TagStart");
-            int returnItem = ((int)(temp14.Invoke(ocx, temp12)));
-            return returnItem;
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("get_TagStart");
+            return ((int)(method.Invoke(ocx, paramsArray)));
         }
         
         public virtual int get_TagStart(object tagIndex)
@@ -450,8 +433,7 @@ namespace AxVSFlex6DAO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TagStart", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = ocx.get_TagStart(tagIndex);
-            return returnValue;
+            return ocx.get_TagStart(tagIndex);
         }
         
         /// <summary>
@@ -466,11 +448,8 @@ namespace AxVSFlex6DAO
             }
             object[] paramsArray = new object[] {
                     System.Reflection.Missing.Value};
-            object[] temp15 = paramsArray;
-            System.Type temp16 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp17 = temp16.GetMethod("get_TagLength");
-            int returnItem = ((int)(temp17.Invoke(ocx, temp15)));
-            return returnItem;
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("get_TagLength");
+            return ((int)(method.Invoke(ocx, paramsArray)));
         }
         
         public virtual int get_TagLength(object tagIndex)
@@ -479,8 +458,7 @@ namespace AxVSFlex6DAO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TagLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = ocx.get_TagLength(tagIndex);
-            return returnValue;
+            return ocx.get_TagLength(tagIndex);
         }
         
         /// <summary>
@@ -495,12 +473,9 @@ namespace AxVSFlex6DAO
             }
             object[] paramsArray = new object[] {
                     System.Reflection.Missing.Value};
-            object[] temp18 = paramsArray;
-            System.Type temp19 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp20 = temp19.GetMethod("get_TagString");
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("get_TagString");
             // A null returned from the control comes back as null instead of throwing.
-            string returnItem = ((string)(temp20.Invoke(ocx, temp18)));
-            return returnItem;
+            return ((string)(method.Invoke(ocx, paramsArray)));
         }
         
         public virtual string get_TagString(object tagIndex)
@@ -509,8 +484,7 @@ namespace AxVSFlex6DAO
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TagString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = ocx.get_TagString(tagIndex);
-            return returnValue;
+            return ocx.get_TagString(tagIndex);
         }
         
         /// <summary>
@@ -528,10 +502,8 @@ namespace AxVSFlex6DAO
             object[] paramsArray = new object[] {
                     Type.Missing,
                     pVal};
-            object[] temp21 = paramsArray;
-            System.Type temp22 = typeof(VSFlex6DAO.IvsFlexString);
-            System.Reflection.MethodInfo temp23 = temp22.GetMethod("set_TagString");
-            temp23.Invoke(ocx, temp21);
+            System.Reflection.MethodInfo method = typeof(VSFlex6DAO.IvsFlexString).GetMethod("set_TagString");
+            method.Invoke(ocx, paramsArray);
         }
         
         /// <summary>
