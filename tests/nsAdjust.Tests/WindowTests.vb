@@ -1,8 +1,8 @@
 Imports Microsoft.VisualBasic.Compatibility
 Imports nsAdjustTests.TheProgram
 
-''' <summary>One test a job, through the window's own buttons, with the board stand-in on the line.</summary>
-Public Class JobTests
+''' <summary>What the window does, each once, through its own buttons, with the board stand-in on the line.</summary>
+Public Class WindowTests
     Private Shared Function Bit(ByVal row As Label, ByVal n As Integer) As String
         Return Mid(row.Text, 2 * n + 1, 2)
     End Function
