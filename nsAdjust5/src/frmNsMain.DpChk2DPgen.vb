@@ -4,8 +4,6 @@ Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class frmNsMain
 	Inherits System.Windows.Forms.Form
-#Region "Windows フォーム デザイナで生成されたコード "
-#End Region
     Private Sub cmdDpChk2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDpChk2.Click
         Dim i0 As Short
         Dim i1 As Short

@@ -67,7 +67,6 @@ Partial Friend Class frmNsMain
 
     Private Sub frmNsMain_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 
         ' Saved in twips before FormClosed calls frmNsMainSave.
         IoFrmTop = VB6.PixelsToTwipsY(Me.Top) ' Main
@@ -361,8 +360,6 @@ Partial Friend Class frmNsMain
     End Sub
 
     Private Sub lblOut_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lblOut.MouseDown
-        Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
         Dim X As Single = VB6.PixelsToTwipsX(eventArgs.X)
         Dim Y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         Dim Index As Short = lblOut.GetIndex(eventSender)
@@ -373,7 +370,6 @@ Partial Friend Class frmNsMain
         Dim Qx, Qy As Single
         Dim Row, tmpX As Single
         Dim Wid As Single
-        Dim tmpByte(16) As Byte
 
         ' X and Y are in twips, with each bit cell 152 wide after a 7-twip margin. ix is the char
         ' offset of the bit, so X = 7 + 152*3 + 50 gives ix = 6, which is bit 3. Only clicks
@@ -408,7 +404,6 @@ Partial Friend Class frmNsMain
 
     Private Sub cmdOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOpen.Click
         Dim i As Short
-        Dim j As Short
         Dim k As Short
         Dim CommNum As Short
         CommNum = 0
