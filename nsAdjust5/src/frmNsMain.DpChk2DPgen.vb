@@ -8,7 +8,7 @@ Partial Friend Class frmNsMain
         Dim i0 As Short
         Dim i1 As Short
         Dim i2 As Short
-        Dim sng0 As Single
+        Dim dp_rat As Single
         Dim str1 As String
         Dim pitch As Single
         Dim mini As Single
@@ -27,7 +27,7 @@ Partial Friend Class frmNsMain
 
         ' This only reads the reply to the LS command, waiting up to 10 seconds. A status of 9
         ' means no reply arrived and 8 means too few units.
-        chk_rts = nsGetTowDpInfo(i1, i2, sng0, pitch, mini)
+        chk_rts = nsGetTowDpInfo(i1, i2, dp_rat, pitch, mini)
         Me.lblStat2.Text = chk_rts
 
         str1 = Hex(i1)
@@ -40,15 +40,15 @@ Partial Friend Class frmNsMain
         If str1 = "A" Then str1 = "0"
         Me.lblDpNum2(1).Text = str1
 
-        Me.lblRate2.Text = VB6.Format(sng0, "###.00")
+        Me.lblRate2.Text = VB6.Format(dp_rat, "###.00")
         Me.lblPPS2.Text = VB6.Format(pitch, "###.00")
         Me.lblMiniPos.Text = VB6.Format(mini, "###.00")
     End Sub
     Private Sub cmdDPgen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDPgen.Click
-        Dim dp_pos As String
+        Dim dp_cmd As String
         Dim str1 As String
         Dim pos1 As Short
-        Dim pos3 As Short
+        Dim dp_cnt As Short
         Dim pps As Short
         Dim sltn As Short
 
@@ -71,12 +71,12 @@ Partial Friend Class frmNsMain
             pos1 = InStr(pos1 + 1, str1, "0")
         Loop
 
-        pos3 = Len(str1)
+        dp_cnt = Len(str1)
         ' The fields are not padded, so each stays one hex digit only while its value is under 16.
         ' For example, sltn 2, pps 30 and "12A" give "KN23312A".
-        dp_pos = "KN" & Hex(sltn) & Hex(pps) & Hex(pos3) & str1
+        dp_cmd = "KN" & Hex(sltn) & Hex(pps) & Hex(dp_cnt) & str1
         ' This writes directly rather than through nsSndCommand, so the open-port check and the
         ' input-buffer clear are skipped and no reply is read.
-        Me.MSComm1.Output = dp_pos & Chr(&HD)
+        Me.MSComm1.Output = dp_cmd & Chr(&HD)
     End Sub
 End Class
